@@ -160,7 +160,7 @@ DoNext:
         If ListBox1.SelectedIndex > 0 Then
             Dim newindex As Integer = ListBox1.SelectedIndex - 1
             ListBox1.Items.Insert(newindex, ListBox1.SelectedItem)
-            ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
+            ListBox1.Items.RemoveAt(newindex + 2)
             ListBox1.SelectedIndex = newindex
         End If
 
@@ -293,7 +293,7 @@ DoNext:
         If destLinesPerFile < 1 Then destLinesPerFile = 1000000000000000000
         Dim destMBPerFile As Double = 999999999999999
         If RadioButton10.Checked Then destMBPerFile = Val(cMBPerFile.Text)
-        If destMBPerFile < 0 Then destMBPerFile = 999999999999999
+        If destMBPerFile <= 0 Then destMBPerFile = 999999999999999
         ' For example, 10 MB gives 10 * 1024 * 1024 = 10,485,760.
         Dim destBytesPerFile As Double = destMBPerFile * 1024 * 1024
         Dim EL As String = vbCrLf
@@ -364,6 +364,17 @@ DoNext:
 
             Say("Working on: " & fname)
             Dim objReader As New StreamReader(fn)
+            ' Autodetect keeps the file's own line ending, found at its first line: LF alone, or
+            ' else CR LF, which is also taken for a file that has no line ending.
+            If RadioButton7.Checked Then
+                Dim det As New StreamReader(fn)
+                Dim prev As Integer = -1
+                Do While det.Peek() <> -1 And det.Peek() <> 10
+                    prev = det.Read()
+                Loop
+                EL = If(det.Peek() = 10 And prev <> 13, vbLf, vbCrLf)
+                det.Close()
+            End If
             nL = 0
             Do While objReader.Peek() <> -1
                 nL += 1
