@@ -31,8 +31,7 @@ Module basGeneral
 	End Function
 
 	Public Function IsBinaryExtension(ByVal fn As String) As Boolean
-		Dim ext As String = LCase(GetFileExtension(fn))
-		Return ext <> "" And InStr(BINARY_EXTENSIONS, "|" & ext & "|") > 0
+		Return InStr(BINARY_EXTENSIONS, "|" & LCase(GetFileExtension(fn)) & "|") > 0
 	End Function
 
 	Public Function ReplaceAnyCase(ByVal s As String, ByVal find As String, ByVal replaceWith As String) As String
