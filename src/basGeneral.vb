@@ -66,12 +66,11 @@ Module basGeneral
 	''' Writes the whole text to the file, replacing what was there. Every caller passes "", False,
 	''' False for the last three arguments, which ask for nothing more.
 	''' </summary>
-	Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "", Optional ByVal Option1 As Boolean = False, Optional ByVal Option2 As Boolean = False) As Boolean
+	Sub SaveTextToFile(ByVal strData As String, ByVal FullPath As String, ByVal ErrInfo As String, ByVal Option1 As Boolean, ByVal Option2 As Boolean)
 		IO.File.WriteAllText(FullPath, strData)
-		Return True
-	End Function
+	End Sub
 
-	Public Function GetFileContents(ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As String
+	Public Function GetFileContents(ByVal FullPath As String, ByVal ErrInfo As String) As String
 		Return IO.File.ReadAllText(FullPath)
 	End Function
 
