@@ -108,6 +108,7 @@ DoNext:
         If MsgBox("Would you like to clear the list?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Clear") = MsgBoxResult.Yes Then
             ListBox1.Items.Clear()
         End If
+        UpdateStats()
 
     End Sub
     ''' <summary>
@@ -143,6 +144,7 @@ DoNext:
         If MsgBox("Would you like to remove this item?" & vbCrLf & vbCrLf & fn, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Remove") = MsgBoxResult.Yes Then
             ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
         End If
+        UpdateStats()
 
     End Sub
     Private Sub ListBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListBox1.KeyDown

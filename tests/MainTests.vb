@@ -87,9 +87,11 @@ Public Class MainTests
                    Assert.Equal({"a.txt", "b.txt", "c.txt"}, Names(m))
                    m.Button8.PerformClick()
                    Assert.Equal({"a.txt", "c.txt"}, Names(m))
+                   Assert.Equal("2 files", m.lblFileCount.Text)
                    m.ListBox1.SelectedIndex = 0
                    Press(m.ListBox1, Keys.Delete)
                    Assert.Equal({"c.txt"}, Names(m))
+                   Assert.Equal("1 files", m.lblFileCount.Text)
                End Sub, Pick("a.txt", "b.txt", "c.txt"), "No", "Yes", "Yes")
         Assert.Equal({"Open", "Remove", "Remove", "Remove"}, Titles)
     End Sub
@@ -104,6 +106,7 @@ Public Class MainTests
                    Assert.Equal({"a.txt"}, Names(m))
                    m.Button3.PerformClick()
                    Assert.Empty(m.ListBox1.Items)
+                   Assert.Equal("0 files", m.lblFileCount.Text)
                End Sub, Pick("a.txt"), "No", "Yes")
         Assert.Equal({"Open", "Clear", "Clear"}, Titles)
     End Sub
