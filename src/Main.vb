@@ -267,11 +267,11 @@ DoNext:
         Dim fn As String = ""
         Dim ext As String
         outDir = tOUT.Text
-        ' A backslash is appended and any doubled ones are collapsed, so paths with or without a
-        ' trailing slash both work. For example, "C:\Output\" becomes "C:\Output\\" and then
-        ' "C:\Output\".
+        ' A backslash is appended and any doubled ones after the first character are collapsed, so
+        ' paths with or without a trailing slash both work and a share's leading "\\" stays. For
+        ' example, "C:\Output\" becomes "C:\Output\\" and then "C:\Output\".
         outDir &= "\"
-        outDir = ReplaceAnyCase(outDir, "\\", "\")
+        outDir = Mid(outDir, 1, 1) & ReplaceAnyCase(Mid(outDir, 2), "\\", "\")
         MakeADir(outDir)
         If Not Directory.Exists(outDir) Then
             MsgBox("Unable to create output directory!", MsgBoxStyle.Critical, "Error")
@@ -312,8 +312,8 @@ DoNext:
         Dim x1 As String = LCase(REQUIRED_STRING())
         Dim x2 As String = LCase(IGNORED_STRING())
 
-        If Len(x1) > 1 Then haveR = True
-        If Len(x2) > 1 Then haveI = True
+        If Len(x1) > 0 Then haveR = True
+        If Len(x2) > 0 Then haveI = True
         ' Split on an empty string yields one empty element, and the s1 <> "" checks skip it.
         parts = Split(x1, "<&#")
         ignoreL = Split(x2, "<&#")
@@ -363,9 +363,13 @@ DoNext:
             ' Resume Next lets this Close fall through before the real file is opened.
             fw.Close()
             fw = File.AppendText(outFile)
+            If Not File.Exists(outFile) Then MsgBox("Unable to create output file!", MsgBoxStyle.Critical, "Error") : IS_CANCELLED = True : GoTo DoneAll
 
             Say("Working on: " & fname)
-            Dim objReader As New StreamReader(fn)
+            ' An input file that can't be opened is logged and skipped.
+            Dim objReader As StreamReader = Nothing
+            objReader = New StreamReader(fn)
+            If objReader Is Nothing Then Say("Error on " & fname) : fw.Close() : GoTo DoNext
             ' Autodetect keeps the file's own line ending, found at its first line: LF alone, or
             ' else CR LF, which is also taken for a file that has no line ending.
             If RadioButton7.Checked Then
@@ -429,9 +433,10 @@ DoNext:
                 If IS_TRIAL_VERSION Then
                     If linecountT > 100 Then
                         If MsgBox("Demo limited to 100 lines. Please upgrade to remove limits.", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "") = MsgBoxResult.Yes Then OPEN_ORDERING_URL()
-                        ' GoTo DoneAll skips the Close after the read loop, so the writer is
-                        ' closed here.
+                        ' GoTo DoneAll skips the Close after the read loop, so the writer and
+                        ' the reader are closed here.
                         fw.Close()
+                        objReader.Close()
                         GoTo DoneAll
                     End If
                 End If
@@ -472,6 +477,7 @@ DoNextF:
                 End While
             Loop
             fw.Close()
+            objReader.Close()
 
             ' Cancel stops after the current output file is closed, and the remaining input files
             ' are not read.

@@ -189,6 +189,9 @@ Public Class MainTests
                    m.tFROM.Text = "2"
                    m.tTO.Text = "4"
                    Assert.Equal({Numbered("a", 2, 4) & Numbered("b", 2, 4)}, Texts(Extract(m, "range")))
+                   File.Delete(Path.Combine(Dir, "a.txt"))
+                   Assert.Equal({Numbered("b", 2, 4)}, Texts(Extract(m, "deleted")))
+                   Assert.Contains("Error on a.txt", Log(m))
                End Sub, Pick("a.txt", "b.txt"))
     End Sub
 
@@ -201,6 +204,11 @@ Public Class MainTests
                    m.R.Items.Add("WARNING")
                    m.R2.Items.Add("Debug")
                    Assert.Equal({"Error one" & vbCrLf & "warning two" & vbCrLf}, Texts(Extract(m, "out")))
+                   m.R2.Items(0) = "w"
+                   Assert.Equal({"Error one" & vbCrLf & "ERROR debug four" & vbCrLf}, Texts(Extract(m, "one ignored letter")))
+                   m.R.Items.Clear()
+                   m.R.Items.Add("F")
+                   Assert.Equal({"info three" & vbCrLf & "ERROR debug four" & vbCrLf}, Texts(Extract(m, "one required letter")))
                End Sub, Pick("a.txt"))
     End Sub
 
