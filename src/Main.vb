@@ -300,7 +300,6 @@ DoNext:
         Dim destBytesPerFile As Double = destMBPerFile * 1024 * 1024
         Dim EL As String = vbCrLf
         If RadioButton5.Checked Then EL = vbLf
-        Dim t As String = ""
         Dim destLine As Double
         Dim s1 As String
         Dim parts() As String
@@ -357,7 +356,6 @@ DoNext:
                 KillAFile(outFile)
             End If
 
-            t = Filename_Only(outFile)
             Application.DoEvents()
             ' In the per-file and split modes, fw is still Nothing on the first pass. On Error
             ' Resume Next lets this Close fall through before the real file is opened.
@@ -461,7 +459,6 @@ DoNext:
                         KillAFile(outFile)
                     End If
 
-                    t = Filename_Only(outFile)
                     Application.DoEvents()
                     fw.Close()
                     fw = File.AppendText(outFile)
@@ -509,8 +506,7 @@ DoneAll:
                 data &= R.Items(i).ToString & "<<<###>>>"
             Next
         End If
-        Dim st As String = data
-        SaveTextToFile(st, chkFile1, "", False, False)
+        SaveTextToFile(data, chkFile1, "", False, False)
     End Sub
     Public Sub LoadReplacements1()
         On Error Resume Next
@@ -535,8 +531,7 @@ DoneAll:
                 data &= R2.Items(i).ToString & "<<<###>>>"
             Next
         End If
-        Dim st As String = data
-        SaveTextToFile(st, chkFile2, "", False, False)
+        SaveTextToFile(data, chkFile2, "", False, False)
     End Sub
     Public Sub LoadReplacements2()
         On Error Resume Next
