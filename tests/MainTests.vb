@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test a job of the program, each through the form that the program's own start opens.
+''' Tests of what the program does, each through the form that the program's own start opens.
 ''' </summary>
 Public Class MainTests
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
